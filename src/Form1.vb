@@ -32,14 +32,14 @@ Public Class Form1
         Form2.Show()
         Form2.TextBox1.Text = fn
 
-        ' The extension is cut only when the last dot comes after the last backslash, so
-        ' "C:\a.b\memo" keeps its name instead of becoming "C:\a".
-        If fn.LastIndexOf(".") > fn.LastIndexOf("\") Then
+        ' The extension is cut only when the last dot comes after the last folder separator, so
+        ' "/tmp/a.b/memo" keeps its name instead of becoming "/tmp/a".
+        If fn.LastIndexOf(".") > fn.LastIndexOf(IO.Path.DirectorySeparatorChar) Then
             fn = (fn.Substring(0, fn.LastIndexOf(".")))
         End If
 
-        ' For example, "C:\work\memo.txt" ends up as "memo".
-        fn = (fn.Substring(fn.LastIndexOf("\") + 1))
+        ' For example, "/home/user/memo.txt" ends up as "memo".
+        fn = (fn.Substring(fn.LastIndexOf(IO.Path.DirectorySeparatorChar) + 1))
 
         Form2.TextBox2.Text = fn
 
