@@ -13,6 +13,12 @@ Module Launcher
         End Get
     End Property
 
+    Public ReadOnly Property Registration As Form2
+        Get
+            Return WindowsApplication1.My.MyProject.Forms.Form2
+        End Get
+    End Property
+
     Public ReadOnly Property Settings As Form3
         Get
             Return WindowsApplication1.My.MyProject.Forms.Form3
@@ -27,15 +33,39 @@ Module Launcher
         DB.Execute(File.ReadAllText(Folder & "data.sql") & rows)
     End Sub
 
-    ' A new database, then the launcher loads as it does at start.
+    ' A new database, then the launcher loads as it does at start, when no position lock is set yet.
     Sub Fresh(Optional rows As String = "")
         Database(rows)
+        lc = Nothing
         If Main.Visible Then Raise(Main, "OnLoad", EventArgs.Empty) Else Main.Show()
     End Sub
 
     Sub Raise(target As Object, method As String, e As EventArgs)
         target.GetType().GetMethod(method, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(target, {e})
     End Sub
+
+    ' Opens the settings dialog and clicks the given tab.
+    Sub OpenTab(tab As Integer)
+        Settings.Show()
+        Settings.TabControl1.SelectedIndex = tab
+        Raise(Settings.TabControl1, "OnClick", EventArgs.Empty)
+    End Sub
+
+    ' Runs the action and closes the message box it shows; returns the message box's caption.
+    Function Answer(action As Action) As String
+        Dim caption As String = Nothing
+        Dim timer As New System.Windows.Forms.Timer With {.Interval = 200}
+        AddHandler timer.Tick, Sub()
+                                   For Each box As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList()
+                                       caption = box.Text
+                                       box.Close()
+                                   Next
+                               End Sub
+        timer.Start()
+        action()
+        timer.Dispose()
+        Return caption
+    End Function
 
     ' One column of each row, as text.
     Function Query(column As String, sql As String) As String
