@@ -91,6 +91,7 @@ Public Class Form3
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
         Dim temp(3) As String
         Dim rc As Integer
+        If DataGridView1.CurrentCell Is Nothing Then Exit Sub
         rc = DataGridView1.CurrentCell.RowIndex
         If rc > 0 Then
             temp(0) = DataGridView1.Rows(rc).Cells(0).Value
@@ -109,6 +110,7 @@ Public Class Form3
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
         Dim temp(3) As String
         Dim rc As Integer
+        If DataGridView1.CurrentCell Is Nothing Then Exit Sub
         rc = DataGridView1.CurrentCell.RowIndex
         If rc < DataGridView1.RowCount - 1 Then
             temp(0) = DataGridView1.Rows(rc).Cells(0).Value
@@ -186,6 +188,7 @@ Public Class Form3
         Dim cate As String
         Dim rs5 As New ADODB.Recordset
 
+        If DataGridView1.CurrentCell Is Nothing Then Exit Sub
         rc = DataGridView1.CurrentCell.RowIndex
         ' Linked titles are looked up by the name in the first column, which is the name as
         ' currently edited in the grid.
@@ -230,6 +233,7 @@ Public Class Form3
     Private Sub Button10_Click(sender As Object, e As EventArgs) Handles Button10.Click
         Dim temp(3) As String
         Dim rc As Integer
+        If DataGridView2.CurrentCell Is Nothing Then Exit Sub
         rc = DataGridView2.CurrentCell.RowIndex
         If rc > 0 Then
             temp(0) = DataGridView2.Rows(rc).Cells(0).Value
@@ -248,6 +252,7 @@ Public Class Form3
     Private Sub Button9_Click(sender As Object, e As EventArgs) Handles Button9.Click
         Dim temp(3) As String
         Dim rc As Integer
+        If DataGridView2.CurrentCell Is Nothing Then Exit Sub
         rc = DataGridView2.CurrentCell.RowIndex
         If rc < DataGridView2.RowCount - 1 Then
             temp(0) = DataGridView2.Rows(rc).Cells(0).Value
@@ -266,6 +271,7 @@ Public Class Form3
     Private Sub Button11_Click(sender As Object, e As EventArgs) Handles Button11.Click
         Dim rc As Integer
         Dim n As Integer
+        If DataGridView2.CurrentCell Is Nothing Then Exit Sub
         rc = DataGridView2.CurrentCell.RowIndex
         ' This removes the row only from the grid. The title is deleted when the tab is saved,
         ' because its sort stays 0.

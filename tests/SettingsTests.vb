@@ -34,6 +34,22 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
+    Sub GridButtonsDoNothingWhileTheGridIsEmpty()
+        Fresh()
+        Settings.Close()
+        OpenTab(0)
+        For Each button As Button In {Settings.Button2, Settings.Button3, Settings.Button4}
+            button.PerformClick()
+        Next
+        OpenTab(1)
+        For Each button As Button In {Settings.Button9, Settings.Button10, Settings.Button11}
+            button.PerformClick()
+        Next
+        Assert.Equal(0, Settings.DataGridView2.RowCount)
+        Settings.Close()
+    End Sub
+
+    <Fact>
     Sub TitleSaveKeepsGridOrderAndDeletesOnlyWithinCategory()
         Fresh("insert into ランチャーカテゴリ (カテゴリ,ソート) values ('X',1),('Y',2);" &
               "insert into ランチャー (カテゴリ,タイトル,ソート) values ('X','t1',1),('X','t2',2),('X','t3',3),('Y','y1',0);")
