@@ -190,9 +190,9 @@ Public Class Form3
 
         If DataGridView1.CurrentCell Is Nothing Then Exit Sub
         rc = DataGridView1.CurrentCell.RowIndex
-        ' Linked titles are looked up by the name in the first column, which is the name as
-        ' currently edited in the grid.
-        cate = DataGridView1.Rows(rc).Cells(0).Value.ToString()
+        ' Linked titles are looked up by the name in the second column, which is the name still
+        ' in the database, so a rename not yet saved does not hide them.
+        cate = DataGridView1.Rows(rc).Cells(1).Value.ToString()
         rs5.Open("select * from ランチャー where カテゴリ = '" + cate.Replace("'", "''") + "' ;", DB, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
         If rs5.EOF = False Then
             MsgBox("カテゴリに紐つくタイトルが残っているため、削除できません。", , "メッセージ")
