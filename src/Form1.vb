@@ -120,6 +120,7 @@ Public Class Form1
                 rs.MoveNext()
             Loop Until (rs.EOF = True)
         End If
+        rs.Close()
         Return ""
 
     End Function
@@ -139,6 +140,7 @@ Public Class Form1
                 rs.MoveNext()
             Loop Until (rs.EOF = True)
         End If
+        rs.Close()
 
     End Sub
 
@@ -153,6 +155,7 @@ Public Class Form1
             rs.Open("select * from ランチャー where カテゴリ = '" & Replace(ComboBox1.Text, "'", "''") & "' and タイトル = '" & Replace(ComboBox2.Text, "'", "''") & "' ;", DB, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
             ' The shortcut file is named by the row's ID, so ID 12 opens datalist\12.lnk.
             System.Diagnostics.Process.Start(fd & rs.Fields.Item("ID").Value.ToString & ".lnk")
+            rs.Close()
 
         End If
     End Sub

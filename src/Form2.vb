@@ -18,6 +18,7 @@ Public Class Form2
                 rs.MoveNext()
             Loop Until rs.EOF = True
         End If
+        rs.Close()
     End Sub
 
     ''' <summary>
@@ -35,6 +36,7 @@ Public Class Form2
         rs.Open("select max(ID) as ID from ランチャー ;", DB, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
         ws = CreateObject("WScript.Shell")
         sc = ws.CreateShortcut(fd & rs.Fields("ID").Value.ToString & ".lnk")
+        rs.Close()
         sc.TargetPath = TextBox1.Text
         sc.Save()
         Form1.setcombo()

@@ -32,6 +32,7 @@ Public Class Form3
                         rs4.MoveNext()
                     Loop Until rs4.EOF = True
                 End If
+                rs4.Close()
             Case Is = 1
                 Dim rs2 As New ADODB.Recordset
                 ComboBox1.Items.Clear()
@@ -44,6 +45,7 @@ Public Class Form3
                         rs2.MoveNext()
                     Loop Until rs2.EOF = True
                 End If
+                rs2.Close()
             Case Is = 2
                 Dim rs3 As New ADODB.Recordset
                 ComboBox2.Items.Clear()
@@ -61,6 +63,7 @@ Public Class Form3
                         rs3.MoveNext()
                     Loop Until rs3.EOF = True
                 End If
+                rs3.Close()
             Case Is = 3
                 Dim rs As New ADODB.Recordset
                 Dim rs5 As New ADODB.Recordset
@@ -80,6 +83,9 @@ Public Class Form3
                 If rs6.Fields("設定値").Value.ToString() = "setting" Then
                     RadioButton1.Checked = True
                 End If
+                rs.Close()
+                rs5.Close()
+                rs6.Close()
         End Select
 
     End Sub
@@ -195,9 +201,11 @@ Public Class Form3
         cate = DataGridView1.Rows(rc).Cells(1).Value.ToString()
         rs5.Open("select * from ランチャー where カテゴリ = '" + cate.Replace("'", "''") + "' ;", DB, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
         If rs5.EOF = False Then
+            rs5.Close()
             MsgBox("カテゴリに紐つくタイトルが残っているため、削除できません。", , "メッセージ")
             Exit Sub
         End If
+        rs5.Close()
 
         ' The deletion only changes the grid. Rows below shift up by one and the last row is
         ' dropped. The database row is removed on save, because its sort stays 0.
@@ -225,6 +233,7 @@ Public Class Form3
                 rs4.MoveNext()
             Loop Until rs4.EOF = True
         End If
+        rs4.Close()
     End Sub
 
     ''' <summary>
@@ -310,6 +319,7 @@ Public Class Form3
                 rs4.MoveNext()
             Loop Until rs4.EOF = True
         End If
+        rs4.Close()
     End Sub
 
     Private Sub Button14_Click(sender As Object, e As EventArgs) Handles Button14.Click

@@ -77,6 +77,10 @@ Namespace ADODB
             position += 1
         End Sub
 
+        Public Sub Close()
+            rows.Clear()
+        End Sub
+
         Public ReadOnly Property Fields As Fields
             Get
                 Return New Fields(rows(position))
