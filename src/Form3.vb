@@ -222,7 +222,7 @@ Public Class Form3
         Dim rs4 As New ADODB.Recordset
         Dim rc4 As Integer
         DataGridView2.Rows.Clear()
-        rs4.Open("select * from ランチャー where カテゴリ = '" + ComboBox1.Text.ToString().Replace("'", "''") + "' order by ソート asc ;", DB, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
+        rs4.Open("select * from ランチャー where カテゴリ = '" + ComboBox1.Text.Replace("'", "''") + "' order by ソート asc ;", DB, ADODB.CursorTypeEnum.adOpenForwardOnly, ADODB.LockTypeEnum.adLockOptimistic)
         If rs4.EOF = False Then
             Do
                 DataGridView2.Rows.Add()
@@ -298,12 +298,12 @@ Public Class Form3
         ' This uses the same mark-and-sweep as the category save. Only titles of the selected
         ' category are reset to 0, and titles removed from the grid stay at 0 and are deleted
         ' below.
-        DB.Execute("update ランチャー set ソート = 0 where カテゴリ = '" + ComboBox1.Text.ToString().Replace("'", "''") + "' ;")
+        DB.Execute("update ランチャー set ソート = 0 where カテゴリ = '" + ComboBox1.Text.Replace("'", "''") + "' ;")
         rc = DataGridView2.RowCount
         For n2 = 1 To rc
             DB.Execute("update ランチャー set タイトル = '" + DataGridView2.Rows(n2 - 1).Cells(0).Value.ToString.Replace("'", "''") + "',ソート = " + n2.ToString + " where ID = " + Val(DataGridView2.Rows(n2 - 1).Cells(2).Value.ToString).ToString + " ;")
         Next n2
-        DB.Execute("delete from ランチャー where カテゴリ = '" + ComboBox1.Text.ToString().Replace("'", "''") + "' and ソート = 0 ;")
+        DB.Execute("delete from ランチャー where カテゴリ = '" + ComboBox1.Text.Replace("'", "''") + "' and ソート = 0 ;")
         Form1.setcombo()
         Me.Close()
     End Sub
