@@ -5,11 +5,9 @@ Public Class Form1
     ''' The position is saved first, then End stops the whole program.
     ''' </summary>
     Private Sub Form1_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
-        Dim form1locationX As Integer = Me.Location.X
-        Dim form1locationY As Integer = Me.Location.Y
         '位置のセーブ
-        DB.Execute("update パラメータ set 設定値 = '" & form1locationX & "' where 設定内容 = 'ランチャーx' ;")
-        DB.Execute("update パラメータ set 設定値 = '" & form1locationY & "' where 設定内容 = 'ランチャーy' ;")
+        DB.Execute("update パラメータ set 設定値 = '" & Me.Location.X & "' where 設定内容 = 'ランチャーx' ;")
+        DB.Execute("update パラメータ set 設定値 = '" & Me.Location.Y & "' where 設定内容 = 'ランチャーy' ;")
         End
 
     End Sub
